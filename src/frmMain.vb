@@ -94,9 +94,8 @@ Public Class frmMain
 
             Return intTotMinutes
         Catch exp As Exception
-            MsgBox("An error occurred: " & exp.Message, MsgBoxStyle.Information, "Time time time")
-            ' Exit Function here returns 0, so after an overflow the caller still shows 0.
-            Exit Function
+            ' An overflow goes on to the caller, whose Try reports it, so no total is shown.
+            Throw
         End Try
     End Function
 
@@ -136,8 +135,7 @@ Public Class frmMain
             Return GetTotalMinutes(intHours2, intMinutes2) - GetTotalMinutes(intHours1, intMinutes1)
 
         Catch exp As Exception
-            MsgBox("An error occurred: " & exp.Message, MsgBoxStyle.Information, "Time time time")
-            Exit Function
+            Throw
         End Try
     End Function
 

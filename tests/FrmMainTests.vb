@@ -102,12 +102,12 @@ Public Class FrmMainTests
     End Sub
 
     <Fact>
-    Public Sub TotalMinutesOverflowIsReportedThenZero()
+    Public Sub TotalMinutesOverflowIsReportedOnceWithNoTotalOrDifference()
         Click(_form.btnEnterTime, "40000000", "0")
         Click(_form.btnGetTotMinutes)
+        Click(_form.btnDifference)
         Assert.Equal(2, _messages.Count)
-        Assert.StartsWith("An error occurred: ", _messages(0))
-        Assert.Equal("Total minutes are: 0", _messages(1))
+        Assert.All(_messages, Sub(message) Assert.StartsWith("An error occurred: ", message))
     End Sub
 
 End Class
